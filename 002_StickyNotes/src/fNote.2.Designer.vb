@@ -1,0 +1,52 @@
+Partial Class fNote
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents picPin As System.Windows.Forms.PictureBox
+    Friend WithEvents lbHead As System.Windows.Forms.Label
+    Friend WithEvents picClose As System.Windows.Forms.PictureBox
+    Friend WithEvents picTools As System.Windows.Forms.PictureBox
+    Friend WithEvents picSize As System.Windows.Forms.PictureBox
+    Friend WithEvents mnuContextTools As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuCRollUp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCRollUpAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCColorFont As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCPin As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCPinAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCMinimize As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCMinimizeAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCDeleteAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCGoTo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuContextClose As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuCCloseCurrent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCCloseAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lbStatus As System.Windows.Forms.Label
+    Friend WithEvents mnuCWordWrap As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCAutoSize As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCLoadAtStartup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents picUnLock As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCRegister As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCBuy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents picBuy As System.Windows.Forms.PictureBox
+    Friend WithEvents mnuCUnRollAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents picRollUp As System.Windows.Forms.PictureBox
+    Friend WithEvents mnuCUnPinAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCCloseAllButThis As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCShowTips As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ttipNote As System.Windows.Forms.ToolTip
+    Friend WithEvents txNoteRT As System.Windows.Forms.RichTextBox
+    Friend WithEvents mnuCNoteBox As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuCBoxUndo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCBoxCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCBoxCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCBoxPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCBoxDeleteText As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCBoxSelectAll As System.Windows.Forms.ToolStripMenuItem
+End Class
