@@ -12,12 +12,16 @@ Public Class TransparentRichTextBox
         Get
             Dim createParam As CreateParams = MyBase.CreateParams
 
-            ' RICHEDIT50W exists only once msftedit.dll is loaded. If the load fails, the base
-            ' RichTextBox class is kept without the transparent style. &H20 is WS_EX_TRANSPARENT.
-            If LoadLibrary("msftedit.dll") <> IntPtr.Zero Then
-                createParam.ExStyle = createParam.ExStyle Or &H20
-                createParam.ClassName = "RICHEDIT50W"
-            End If
+            ' RICHEDIT50W exists only once msftedit.dll is loaded. If the load fails, or kernel32
+            ' itself is missing, the base RichTextBox class is kept without the transparent style.
+            ' &H20 is WS_EX_TRANSPARENT.
+            Try
+                If LoadLibrary("msftedit.dll") <> IntPtr.Zero Then
+                    createParam.ExStyle = createParam.ExStyle Or &H20
+                    createParam.ClassName = "RICHEDIT50W"
+                End If
+            Catch ex As DllNotFoundException
+            End Try
 
             Return createParam
         End Get

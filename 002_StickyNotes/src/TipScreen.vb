@@ -15,6 +15,12 @@ Public Class tipScreen
         AddHandler lbDragBar.MouseDown, AddressOf lbDragBar_MouseDown
     End Sub
 
+    Private Sub lbDragBar_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+        pntMStart = lbDragBar.PointToScreen(New Point(e.X, e.Y))
+        pntFStart = Me.Location
+        bDrag = True
+    End Sub
+
     Private Sub lbDragBar_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles lbDragBar.MouseMove
         'Move the form
         Try

@@ -31,6 +31,12 @@ Public Class dlgFontColor
     End Sub
 
 #Region "Move Form"
+    Private Sub lbHead_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        pntMStart = lbHead.PointToScreen(New Point(e.X, e.Y))
+        pntFStart = Me.Location
+        bDrag = True
+    End Sub
+
     Private Sub lbHead_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbHead.MouseMove
         Try
             If bDrag Then

@@ -33,6 +33,16 @@ Partial Public Class fNote
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Starts a title-bar drag: the pointer's start in screen coordinates and the form's location.
+    ''' </summary>
+    Private Sub lbDragBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbHead.MouseDown
+        If e.Button <> MouseButtons.Left Then Return
+        pntMStart = lbHead.PointToScreen(New Point(e.X, e.Y))
+        pntFStart = Me.Location
+        bDrag = True
+    End Sub
+
     Private Sub lbDragBar_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbHead.MouseMove
         Try
             If bDrag Then 'Basically if user has clicked mouse down on the control... don't over think it.

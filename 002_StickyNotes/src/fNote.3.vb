@@ -5,9 +5,28 @@ Partial Public Class fNote
 
 #Region "   Declarations "
 
+    <Runtime.InteropServices.DllImport("user32.dll", EntryPoint:="SendMessage")>
+    Private Shared Function SendMessageW(ByVal hWnd As IntPtr, ByVal iMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As IntPtr
+    End Function
+
+    ''' <summary>Sends a window message where user32 exists; elsewhere (Mono) it does nothing.</summary>
+    Private Shared Sub SendMessage(ByVal hWnd As IntPtr, ByVal iMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer)
+        Try
+            SendMessageW(hWnd, iMsg, wParam, lParam)
+        Catch ex As DllNotFoundException
+        End Try
+    End Sub
+
 #End Region
 
 #Region "   Mouse Events on Top Bar "
+
+    Private Sub picSize_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picSize.MouseDown
+        If e.Button <> Windows.Forms.MouseButtons.Left Then Return
+        pntSizeMStart = New Point(MousePosition.X, MousePosition.Y)
+        szFStartSize = Me.Size
+        bSizeDrag = True
+    End Sub
 
     Private Sub picSize_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picSize.MouseMove
 

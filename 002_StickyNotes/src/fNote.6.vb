@@ -1,8 +1,6 @@
 Partial Public Class fNote
     Inherits Form
 
-    Friend Property Note As sNote
-
 
     ''' <summary>
     ''' Runs on every move; when not dragging and not minimized or maximized, a note that leaves the

@@ -40,6 +40,12 @@ Public Class picSound
 		AddHandler lbHead.MouseDown, AddressOf lbHead_MouseDown
 	End Sub
 
+	Private Sub lbHead_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+		pntMStart = lbHead.PointToScreen(New Point(e.X, e.Y))
+		pntFStart = Me.Location
+		bDrag = True
+	End Sub
+
 	' 4/14/2014
 	Private Sub lbHead_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbHead.MouseMove
 

@@ -771,7 +771,7 @@ Public Class snDash
                             OrElse (oCntl.GetType.ToString = rtBx.GetType.ToString) _
                             OrElse (oCntl.GetType.ToString = llSample.GetType.ToString) _
                             OrElse (oCntl.GetType.ToString = dtpSample.GetType.ToString) Then
-                                oCntl.Font = New Font(oCntl.Font.Name, oCntl.Font.Size - 1.25, oCntl.Font.Style)
+                                oCntl.Font = New Font(oCntl.Font.Name, oCntl.Font.Size - 1.25!, oCntl.Font.Style)
                             Else
                                 If (oCntl.GetType.ToString = btnSample.GetType.ToString) Then
                                     oCntl.Font = New Font(oCntl.Font.Name, oCntl.Font.Size - 2, oCntl.Font.Style)

@@ -18,6 +18,12 @@ Public Class wizAlarm
         AddHandler lbHead.MouseDown, AddressOf lbHead_MouseDown
     End Sub
 
+    Private Sub lbHead_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        pntMStart = lbHead.PointToScreen(New Point(e.X, e.Y))
+        pntFStart = Me.Location
+        bDrag = True
+    End Sub
+
     Private Sub lbHead_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbHead.MouseMove
         Try
             If (bDrag = True) Then
