@@ -1,0 +1,28 @@
+''' <summary>Starts the program the way My.Application does, for the tests.</summary>
+Public Module Program
+
+    Public ReadOnly NotesFile As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "cylaZa", "StickyNotes", "sNotes.bin")
+
+    ''' <summary>Shows snDash (its Load checks the licence and opens the notes), answering the tip of the day.</summary>
+    Public Function Start(Optional ByVal bKeepNotes As Boolean = False) As snDash
+        If Not bKeepNotes AndAlso IO.File.Exists(NotesFile) Then IO.File.Delete(NotesFile)
+        OnDialog(Of tipScreen)(Sub(t) t.DialogResult = DialogResult.Cancel)
+        Dim d As snDash = Sticky_Notes.My.Forms.snDash
+        d.Show()
+        Pump()
+        Return d
+    End Function
+
+    ''' <summary>
+    ''' Starts, then goes behind the licence check by the test's own call: the licensed level, and the
+    ''' locked note replaced by a new one, as Register does after a licence is accepted.
+    ''' </summary>
+    Public Function StartLicensed(ByRef d As snDash) As fNote
+        d = Start()
+        d.iLicLevel = 1
+        d.ProcCommand_Local(TNoteCommand.tCloseNote, 0)
+        Pump()
+        Return d.NoteGUIs.Values.Single()
+    End Function
+
+End Module

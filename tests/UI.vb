@@ -1,0 +1,86 @@
+Imports System.Collections.Concurrent
+Imports System.Threading
+
+''' <summary>
+''' Runs test bodies on one UI thread (Windows Forms wants every window on the same thread), and
+''' answers modal dialogs that the code under test opens.
+''' </summary>
+Public Module UI
+
+    Private ReadOnly oWork As New BlockingCollection(Of Action)
+    Private oThread As Thread
+
+    Public Sub Run(ByVal a As Action)
+        If oThread Is Nothing Then
+            oThread = New Thread(Sub()
+                                     For Each w As Action In oWork.GetConsumingEnumerable()
+                                         w()
+                                     Next
+                                 End Sub)
+            oThread.IsBackground = True
+            oThread.SetApartmentState(ApartmentState.STA)
+            oThread.Start()
+        End If
+        Dim oError As Exception = Nothing
+        Dim oDone As New ManualResetEventSlim(False)
+        oWork.Add(Sub()
+                      Try
+                          a()
+                      Catch ex As Exception
+                          oError = ex
+                      Finally
+                          CloseAll()
+                          oDone.Set()
+                      End Try
+                  End Sub)
+        If Not oDone.Wait(TimeSpan.FromSeconds(90)) Then Throw New TimeoutException("The UI thread did not finish")
+        If oError IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(oError).Throw()
+    End Sub
+
+    ''' <summary>Lets the windows handle their messages for a while.</summary>
+    Public Sub Pump(Optional ByVal iMs As Integer = 100)
+        Dim dEnd As Date = Now.AddMilliseconds(iMs)
+        Do
+            Application.DoEvents()
+            Thread.Sleep(5)
+        Loop While Now < dEnd
+    End Sub
+
+    ''' <summary>When a visible form of type T opens (also inside a modal loop), runs act on it once.</summary>
+    Public Sub OnDialog(Of T As Form)(ByVal act As Action(Of T), Optional ByVal fMatch As Func(Of T, Boolean) = Nothing)
+        Dim tmr As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso (fMatch Is Nothing OrElse fMatch(x)))
+                                 If f Is Nothing Then Return
+                                 tmr.Stop()
+                                 tmr.Dispose()
+                                 act(f)
+                             End Sub
+        tmr.Start()
+    End Sub
+
+    ''' <summary>Answers the next message box with the given button, keeping its text.</summary>
+    Public Sub OnMessageBox(ByVal sButton As String, Optional ByVal lTexts As List(Of String) = Nothing)
+        OnDialog(Of Form)(Sub(f)
+                              If lTexts IsNot Nothing Then lTexts.Add(String.Join(vbLf, AllControls(f).Select(Function(c) c.Text)))
+                              Dim b As Button = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "") = sButton)
+                              If b IsNot Nothing Then b.PerformClick() Else f.Close()
+                          End Sub, Function(f) f.GetType.Name = "MessageBoxForm")
+    End Sub
+
+    Private Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
+    Private Sub CloseAll()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            Try
+                f.Dispose()
+            Catch ex As Exception
+            End Try
+        Next
+        Sticky_Notes.My.Forms.snDash = Nothing
+        Application.DoEvents()
+    End Sub
+
+End Module
