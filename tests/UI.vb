@@ -9,6 +9,7 @@ Public Module UI
 
     Private ReadOnly oWork As New BlockingCollection(Of Action)
     Private oThread As Thread
+    Private ReadOnly lWaiting As New List(Of Windows.Forms.Timer)
 
     Public Sub Run(ByVal a As Action)
         If oThread Is Nothing Then
@@ -49,6 +50,7 @@ Public Module UI
     ''' <summary>When a visible form of type T opens (also inside a modal loop), runs act on it once.</summary>
     Public Sub OnDialog(Of T As Form)(ByVal act As Action(Of T), Optional ByVal fMatch As Func(Of T, Boolean) = Nothing)
         Dim tmr As New Windows.Forms.Timer With {.Interval = 50}
+        lWaiting.Add(tmr)
         AddHandler tmr.Tick, Sub()
                                  Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso (fMatch Is Nothing OrElse fMatch(x)))
                                  If f Is Nothing Then Return
@@ -73,6 +75,10 @@ Public Module UI
     End Function
 
     Private Sub CloseAll()
+        For Each tmr As Windows.Forms.Timer In lWaiting
+            tmr.Dispose()
+        Next
+        lWaiting.Clear()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             Try
                 f.Dispose()
@@ -81,6 +87,24 @@ Public Module UI
         Next
         Sticky_Notes.My.Forms.snDash = Nothing
         Application.DoEvents()
+    End Sub
+
+End Module
+
+''' <summary>Raises a control's own events the way Windows Forms does, so its handlers run.</summary>
+Public Module Raise
+
+    Public Sub [Event](ByVal c As Control, ByVal sName As String, ByVal e As EventArgs)
+        c.GetType().GetMethod("On" & sName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {e})
+    End Sub
+
+    Public Sub Click(ByVal c As Control)
+        [Event](c, "Click", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>A left-button mouse event at a point given in the control's own coordinates.</summary>
+    Public Sub Mouse(ByVal c As Control, ByVal sName As String, ByVal p As Point)
+        [Event](c, sName, New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0))
     End Sub
 
 End Module

@@ -20,7 +20,7 @@ Public Class TransparentRichTextBox
                     createParam.ExStyle = createParam.ExStyle Or &H20
                     createParam.ClassName = "RICHEDIT50W"
                 End If
-            Catch ex As DllNotFoundException
+            Catch ex As TypeLoadException
             End Try
 
             Return createParam

@@ -13,7 +13,7 @@ Partial Public Class fNote
     Private Shared Sub SendMessage(ByVal hWnd As IntPtr, ByVal iMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer)
         Try
             SendMessageW(hWnd, iMsg, wParam, lParam)
-        Catch ex As DllNotFoundException
+        Catch ex As TypeLoadException
         End Try
     End Sub
 
