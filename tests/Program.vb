@@ -26,3 +26,12 @@ Public Module Program
     End Function
 
 End Module
+
+''' <summary>Calls a member that the program keeps private, as its own handlers do.</summary>
+Public Module Hidden
+
+    Public Function [Call](ByVal o As Object, ByVal sName As String, ParamArray aArgs As Object()) As Object
+        Return o.GetType().GetMethod(sName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(o, aArgs)
+    End Function
+
+End Module

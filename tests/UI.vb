@@ -61,10 +61,10 @@ Public Module UI
         tmr.Start()
     End Sub
 
-    ''' <summary>Answers the next message box with the given button, keeping its text.</summary>
+    ''' <summary>Answers the next message box with the given button, keeping its caption.</summary>
     Public Sub OnMessageBox(ByVal sButton As String, Optional ByVal lTexts As List(Of String) = Nothing)
         OnDialog(Of Form)(Sub(f)
-                              If lTexts IsNot Nothing Then lTexts.Add(String.Join(vbLf, AllControls(f).Select(Function(c) c.Text)))
+                              If lTexts IsNot Nothing Then lTexts.Add(f.Text)
                               Dim b As Button = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "") = sButton)
                               If b IsNot Nothing Then b.PerformClick() Else f.Close()
                           End Sub, Function(f) f.GetType.Name = "MessageBoxForm")

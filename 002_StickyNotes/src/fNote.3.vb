@@ -289,9 +289,9 @@ Partial Public Class fNote
                         Dim szNew As Size
                         ' The padding is 34 px of width and 80 px of height around the measured
                         ' text. Text measuring 200x100 gives a 234x180 window, and each side is
-                        ' capped at Note.MaxSize.
-                        szNew.Width = textSize.Width + 34
-                        szNew.Height = textSize.Height + 80
+                        ' capped at Note.MaxSize and kept at least at the form's MinimumSize.
+                        szNew.Width = Math.Max(textSize.Width + 34, Me.MinimumSize.Width)
+                        szNew.Height = Math.Max(textSize.Height + 80, Me.MinimumSize.Height)
 
 
                         If szNew.Width <= maxSize.Width Then
