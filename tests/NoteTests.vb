@@ -469,3 +469,28 @@ Public Class NoteTests
     End Sub
 
 End Class
+
+Public Class ClosedNoteTests
+
+    <Fact>
+    Public Sub UnrollAllAndDeleteAllAlsoWorkWhenANoteWasClosed()
+        UI.Run(Sub()
+                   Dim d As snDash = Nothing
+                   Dim f As fNote = StartLicensed(d)
+                   f.txNoteRT.Text = "closed one"
+                   f.mnuCNew.PerformClick()
+                   f.mnuCNew.PerformClick()
+                   Dim g As fNote = d.NoteGUIs(1)
+                   g.mnuCRollUpAll.PerformClick()
+                   f.mnuCCloseCurrent.PerformClick()
+                   g.mnuCUnRollAll.PerformClick()
+                   Assert.True(d.NoteGUIs.Values.All(Function(n) n.Height > 26))
+                   OnMessageBox("Yes")
+                   g.mnuCDeleteAll.PerformClick()
+                   Assert.Equal({0}, d.Notes.Keys)
+                   Assert.Equal("", d.Notes(0).Content)
+                   Assert.True(d.NoteGUIs(0).Visible)
+               End Sub)
+    End Sub
+
+End Class

@@ -255,48 +255,48 @@ Public Class snDash
                 Directory.CreateDirectory(sRef)
             End If
             Dim bFileWasCopied As Boolean = False
-            If Not File.Exists(Me.ApplicationDataPath + "\Default.mp3".ToLower) Then
-                If File.Exists(sRef + "\Default.mp3".ToLower) Then
+            If Not File.Exists(Me.ApplicationDataPath + "\Default.mp3") Then
+                If File.Exists(sRef + "\Default.mp3") Then
                     File.Copy(sRef + "\Default.mp3", Me.ApplicationDataPath + "\Default.mp3")
                 End If
             End If
-            If Not File.Exists(Me.ApplicationDataPath + "\Railroad Crossing.mp3".ToLower) Then
-                If File.Exists(sRef + "\Railroad Crossing.mp3".ToLower) Then
+            If Not File.Exists(Me.ApplicationDataPath + "\Railroad Crossing.mp3") Then
+                If File.Exists(sRef + "\Railroad Crossing.mp3") Then
                     File.Copy(sRef + "\Railroad Crossing.mp3", Me.ApplicationDataPath + "\Railroad Crossing.mp3")
                 End If
             End If
-            If Not File.Exists(Me.ApplicationDataPath + "\Rooster.mp3".ToLower) Then
-                If File.Exists(sRef + "\Rooster.mp3".ToLower) Then
+            If Not File.Exists(Me.ApplicationDataPath + "\Rooster.mp3") Then
+                If File.Exists(sRef + "\Rooster.mp3") Then
                     File.Copy(sRef + "\Rooster.mp3", Me.ApplicationDataPath + "\Rooster.mp3")
                 End If
             End If
-            If Not File.Exists(Me.ApplicationDataPath + "\Ship Bell.mp3".ToLower) Then
-                If File.Exists(sRef + "\Ship Bell.mp3".ToLower) Then
+            If Not File.Exists(Me.ApplicationDataPath + "\Ship Bell.mp3") Then
+                If File.Exists(sRef + "\Ship Bell.mp3") Then
                     File.Copy(sRef + "\Ship Bell.mp3", Me.ApplicationDataPath + "\Ship Bell.mp3")
                 End If
             End If
-            If Not File.Exists(Me.ApplicationDataPath + "\Siren.mp3".ToLower) Then
-                If File.Exists(sRef + "\Siren.mp3".ToLower) Then
+            If Not File.Exists(Me.ApplicationDataPath + "\Siren.mp3") Then
+                If File.Exists(sRef + "\Siren.mp3") Then
                     File.Copy(sRef + "\Siren.mp3", Me.ApplicationDataPath + "\Siren.mp3")
                 End If
             End If
-            If Not File.Exists(Me.ApplicationDataPath + "\Sunday Church.mp3".ToLower) Then
-                If File.Exists(sRef + "\Sunday Church.mp3".ToLower) Then
+            If Not File.Exists(Me.ApplicationDataPath + "\Sunday Church.mp3") Then
+                If File.Exists(sRef + "\Sunday Church.mp3") Then
                     File.Copy(sRef + "\Sunday Church.mp3", Me.ApplicationDataPath + "\Sunday Church.mp3")
                 End If
             End If
-            If Not File.Exists(Me.ApplicationDataPath + "\Tornado Siren.mp3".ToLower) Then
-                If File.Exists(sRef + "\Tornado Siren.mp3".ToLower) Then
+            If Not File.Exists(Me.ApplicationDataPath + "\Tornado Siren.mp3") Then
+                If File.Exists(sRef + "\Tornado Siren.mp3") Then
                     File.Copy(sRef + "\Tornado Siren.mp3", Me.ApplicationDataPath + "\Tornado Siren.mp3")
                 End If
             End If
-            If Not File.Exists(Me.ApplicationDataPath + "\Whistling.mp3".ToLower) Then
-                If File.Exists(sRef + "\Whistling.mp3".ToLower) Then
+            If Not File.Exists(Me.ApplicationDataPath + "\Whistling.mp3") Then
+                If File.Exists(sRef + "\Whistling.mp3") Then
                     File.Copy(sRef + "\Whistling.mp3", Me.ApplicationDataPath + "\Whistling.mp3")
                 End If
             End If
-            If Not File.Exists(Me.ApplicationDataPath + "\Woop Woop.mp3".ToLower) Then
-                If File.Exists(sRef + "\Woop Woop.mp3".ToLower) Then
+            If Not File.Exists(Me.ApplicationDataPath + "\Woop Woop.mp3") Then
+                If File.Exists(sRef + "\Woop Woop.mp3") Then
                     File.Copy(sRef + "\Woop Woop.mp3", Me.ApplicationDataPath + "\Woop Woop.mp3")
                 End If
             End If
@@ -418,8 +418,10 @@ Public Class snDash
                         For Each _kvp As KeyValuePair(Of Integer, sNote) In Me.Notes
                             _kvp.Value.Content = ""
 
-                            Me.NoteGUIs(_kvp.Key).Close()
-                            Me.NoteGUIs(_kvp.Key).Dispose()
+                            If Me.NoteGUIs.ContainsKey(_kvp.Key) Then
+                                Me.NoteGUIs(_kvp.Key).Close()
+                                Me.NoteGUIs(_kvp.Key).Dispose()
+                            End If
                         Next
                         Me.Notes = New SortedDictionary(Of Integer, sNote)
                         Me.NoteGUIs = New SortedDictionary(Of Integer, fNote)
@@ -532,7 +534,9 @@ Public Class snDash
                 Case TNoteCommand.tRestoreAll
                     For Each kvNote As KeyValuePair(Of Integer, sNote) In Me.Notes
                         kvNote.Value.RolledUp = False
-                        Me.NoteGUIs(kvNote.Key).SyncGUI()
+                        If Me.NoteGUIs.ContainsKey(kvNote.Key) Then
+                            Me.NoteGUIs(kvNote.Key).SyncGUI()
+                        End If
                     Next
                 Case TNoteCommand.tSyncFonts
                     Dim fLike As New Font(Me.Notes(iKey).Font.Name, Me.Notes(iKey).Font.Size, Me.Notes(iKey).Font.Style)
