@@ -195,6 +195,12 @@ Public Class NoteTests
                    Dim d As snDash = Nothing
                    Dim f As fNote = StartLicensed(d)
                    f.txNoteRT.Text = "a note"
+                   Mouse(f.picTools, "MouseClick", New Point(2, 2))
+                   Assert.True(f.mnuContextTools.Visible)
+                   f.mnuContextTools.Close()
+                   Mouse(f.picClose, "MouseClick", New Point(2, 2))
+                   Assert.True(f.mnuContextClose.Visible)
+                   f.mnuContextClose.Close()
                    Dim bTop As Boolean = f.Note.TopMost
                    Click(f.picPin)
                    Assert.Equal(Not bTop, f.Note.TopMost)
