@@ -152,6 +152,7 @@ Public Class AlarmTests
             .HourlyMinutesPast = 15, .HourlyStartTime = New Date(2000, 1, 1, 9, 0, 0), .HourlyEndTime = New Date(2000, 1, 1, 11, 0, 0)}
         a.RepeatFrequency = 2001
         Assert.Equal(New Date(2026, 3, 2, 11, 15, 0), a.NextAlarm)
+        a.NextAlarm = a.NextAlarm.AddMinutes(1)
         a.SetNextAlarm()
         Assert.Equal(New Date(2026, 3, 3, 9, 15, 0), a.NextAlarm)
     End Sub
@@ -161,7 +162,8 @@ Public Class AlarmTests
         ' 2026-03-06 is a Friday
         Dim a As clsAlarm = Daily(New Date(2026, 3, 6, 10, 0, 0), DayOfWeek.Monday, DayOfWeek.Friday)
         Assert.Equal(New Date(2026, 3, 9, 9, 30, 0), a.NextAlarm)
-        a = Daily(New Date(2026, 3, 6, 9, 0, 0), DayOfWeek.Friday)
+        ' a daily time that fits the rule is kept: choosing it in the wizard does not skip it
+        a = Daily(New Date(2026, 3, 6, 9, 30, 0), DayOfWeek.Friday)
         Assert.Equal(New Date(2026, 3, 6, 9, 30, 0), a.NextAlarm)
     End Sub
 

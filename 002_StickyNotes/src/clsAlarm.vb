@@ -53,8 +53,9 @@ Public Class clsAlarm
     End Property
 
     ''' <summary>
-    ''' Moves NextAlarm to the first time the repeat rule gives after the NextAlarm it holds. Without
-    ''' repeat, with no frequency or with no weekday for a daily repeat, NextAlarm stays as it is.
+    ''' Moves NextAlarm to the first time the repeat rule gives from the NextAlarm it holds on (a
+    ''' time that fits the rule stays). Without repeat, with no frequency or with no weekday for a
+    ''' daily repeat, NextAlarm stays as it is.
     ''' </summary>
     Public Sub SetNextAlarm()
         If Not Repeat Then Return
@@ -66,12 +67,12 @@ Public Class clsAlarm
                 For i As Integer = 0 To 48
                     Dim d As Date = dHour.AddHours(i).AddMinutes(HourlyMinutesPast)
                     Dim bInWindow As Boolean = If(iStart <= iEnd, d.Hour >= iStart AndAlso d.Hour <= iEnd, d.Hour >= iStart OrElse d.Hour <= iEnd)
-                    If d > dFrom AndAlso bInWindow Then NextAlarm = d : Return
+                    If d >= dFrom AndAlso bInWindow Then NextAlarm = d : Return
                 Next
             Case FREQ_DAILY
                 For i As Integer = 0 To 7
                     Dim d As Date = dFrom.Date.AddDays(i).AddHours(DailyAlarmTime.Hour).AddMinutes(DailyAlarmTime.Minute)
-                    If d > dFrom AndAlso DailyDays.ContainsKey(d.DayOfWeek) Then NextAlarm = d : Return
+                    If d >= dFrom AndAlso DailyDays.ContainsKey(d.DayOfWeek) Then NextAlarm = d : Return
                 Next
             Case FREQ_MONTHLY
                 Dim dMonth As New Date(dFrom.Year, dFrom.Month, 1)
@@ -79,7 +80,7 @@ Public Class clsAlarm
                     Dim m As Date = dMonth.AddMonths(i)
                     Dim iDay As Integer = Math.Min(MonthlyDayOfMonth, Date.DaysInMonth(m.Year, m.Month))
                     Dim d As Date = m.AddDays(iDay - 1).AddHours(MonthlyAlarmTime.Hour).AddMinutes(MonthlyAlarmTime.Minute)
-                    If d > dFrom Then NextAlarm = d : Return
+                    If d >= dFrom Then NextAlarm = d : Return
                 Next
         End Select
     End Sub
