@@ -61,6 +61,16 @@ Public Class LicenseTests
     End Sub
 
     <Fact>
+    Public Sub RegisterSaysWhatFailedAndReturnsFalse()
+        UI.Run(Sub()
+                   Dim lTexts As New List(Of String)
+                   OnMessageBox("OK", lTexts, 2)
+                   Assert.False(New License().Register("", TEST_ROOT, "Test App", "STN"))
+                   Assert.Equal(2, lTexts.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LicenceCheckRefusesWhateverIsStored()
         ClearRoot()
         Dim l As New clsVelbeVel(TEST_ROOT, IO.Path.GetTempPath, "", "")

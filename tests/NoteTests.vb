@@ -500,3 +500,33 @@ Public Class ClosedNoteTests
     End Sub
 
 End Class
+
+Public Class DialogDragTests
+
+    <Fact>
+    Public Sub EachDialogMovesByItsHeader()
+        UI.Run(Sub()
+                   Dim Drag = Sub(f As Form, lbl As Label)
+                                  f.Show()
+                                  f.Location = New Point(100, 100)
+                                  Dim pStart As Point = lbl.PointToScreen(New Point(30, 5))
+                                  Mouse(lbl, "MouseDown", New Point(30, 5))
+                                  Mouse(lbl, "MouseMove", lbl.PointToClient(pStart + New Size(70, 40)))
+                                  Mouse(lbl, "MouseUp", New Point(0, 0))
+                                  Assert.Equal(New Point(170, 140), f.Location)
+                                  Mouse(lbl, "MouseMove", New Point(300, 300))
+                                  Assert.Equal(New Point(170, 140), f.Location)
+                                  f.Close()
+                              End Sub
+                   Dim t As New tipScreen()
+                   Drag(t, t.lbDragBar)
+                   Dim c As New dlgFontColor With {.sSeletedColor = "", .fntNoteFont = New Font(FontFamily.GenericSansSerif, 10)}
+                   Drag(c, c.lbHead)
+                   Dim w As New wizAlarm With {.oAlarm = New clsAlarm}
+                   Drag(w, w.lbHead)
+                   Dim p As New picSound With {.oAlarm = New clsAlarm}
+                   Drag(p, p.lbHead)
+               End Sub)
+    End Sub
+
+End Class

@@ -61,10 +61,11 @@ Public Module UI
         tmr.Start()
     End Sub
 
-    ''' <summary>Answers the next message box with the given button, keeping its caption.</summary>
-    Public Sub OnMessageBox(ByVal sButton As String, Optional ByVal lTexts As List(Of String) = Nothing)
+    ''' <summary>Answers the next message boxes (iTimes of them) with the given button, keeping their captions.</summary>
+    Public Sub OnMessageBox(ByVal sButton As String, Optional ByVal lTexts As List(Of String) = Nothing, Optional ByVal iTimes As Integer = 1)
         OnDialog(Of Form)(Sub(f)
                               If lTexts IsNot Nothing Then lTexts.Add(f.Text)
+                              If iTimes > 1 Then OnMessageBox(sButton, lTexts, iTimes - 1)
                               Dim b As Button = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "") = sButton)
                               If b IsNot Nothing Then b.PerformClick() Else f.Close()
                           End Sub, Function(f) f.GetType.Name = "MessageBoxForm")
