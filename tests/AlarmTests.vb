@@ -133,10 +133,6 @@ Public Class AlarmTests
                    Assert.False(m.IsPlaying)
                    Click(p.picPlay05)
                    Assert.True(m.IsPlaying)
-                   OnDialog(Of Form)(Sub(o)
-                                         Dim t As TextBox = AllText(o).FirstOrDefault()
-                                         o.Close()
-                                     End Sub, Function(o) o.GetType.Name.Contains("File"))
                    p.oAlarm.LastCutomSource = sCustom
                    Click(p.picCustom)
                    Assert.Equal(sCustom, p.oAlarm.SoundFile)
@@ -148,10 +144,6 @@ Public Class AlarmTests
                    IO.File.Delete(sCustom)
                End Sub)
     End Sub
-
-    Private Shared Function AllText(ByVal c As Control) As IEnumerable(Of TextBox)
-        Return c.Controls.OfType(Of TextBox)()
-    End Function
 
     <Fact>
     Public Sub HourlyRunsWithinItsWindow()

@@ -4,8 +4,8 @@ Public Module Program
     Public ReadOnly NotesFile As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "cylaZa", "StickyNotes", "sNotes.bin")
 
     ''' <summary>Shows snDash (its Load checks the licence and opens the notes), answering the tip of the day.</summary>
-    Public Function Start(Optional ByVal bKeepNotes As Boolean = False) As snDash
-        If Not bKeepNotes AndAlso IO.File.Exists(NotesFile) Then IO.File.Delete(NotesFile)
+    Public Function Start() As snDash
+        If IO.File.Exists(NotesFile) Then IO.File.Delete(NotesFile)
         OnDialog(Of tipScreen)(Sub(t) t.DialogResult = DialogResult.Cancel)
         Dim d As snDash = Sticky_Notes.My.Forms.snDash
         d.Show()

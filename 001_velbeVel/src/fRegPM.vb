@@ -36,8 +36,4 @@ Public Class fRegPM
         End If
     End Sub
 
-    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClose.Click
-        Me.DialogResult = DialogResult.Cancel
-    End Sub
-
 End Class
