@@ -2,11 +2,13 @@
 Public Class AlarmTests
 
     Private Shared Function Daily(ByVal dFrom As Date, ParamArray aDays As DayOfWeek()) As clsAlarm
-        Dim a As New clsAlarm With {.IsON = True, .Repeat = True, .NextAlarm = dFrom, .DailyAlarmTime = New Date(2000, 1, 1, 9, 30, 0)}
+        Dim a As New clsAlarm With {.IsON = True, .Repeat = True, .DailyAlarmTime = New Date(2000, 1, 1, 9, 30, 0)}
         For Each dw As DayOfWeek In aDays
             a.DailyDays.Add(dw, dw)
         Next
         a.RepeatFrequency = 2002
+        a.NextAlarm = dFrom
+        a.SetNextAlarm()
         Return a
     End Function
 
@@ -147,9 +149,10 @@ Public Class AlarmTests
 
     <Fact>
     Public Sub HourlyRunsWithinItsWindow()
-        Dim a As New clsAlarm With {.IsON = True, .Repeat = True, .NextAlarm = New Date(2026, 3, 2, 10, 50, 0),
+        Dim a As New clsAlarm With {.IsON = True, .Repeat = True, .RepeatFrequency = 2001,
             .HourlyMinutesPast = 15, .HourlyStartTime = New Date(2000, 1, 1, 9, 0, 0), .HourlyEndTime = New Date(2000, 1, 1, 11, 0, 0)}
-        a.RepeatFrequency = 2001
+        a.NextAlarm = New Date(2026, 3, 2, 10, 50, 0)
+        a.SetNextAlarm()
         Assert.Equal(New Date(2026, 3, 2, 11, 15, 0), a.NextAlarm)
         a.NextAlarm = a.NextAlarm.AddMinutes(1)
         a.SetNextAlarm()
@@ -167,10 +170,22 @@ Public Class AlarmTests
     End Sub
 
     <Fact>
+    Public Sub ChangingTheRuleRestartsTheScheduleFromNow()
+        Dim a As New clsAlarm With {.IsON = True, .Repeat = True, .HourlyMinutesPast = 20,
+            .HourlyStartTime = New Date(2000, 1, 1, 0, 0, 0), .HourlyEndTime = New Date(2000, 1, 1, 23, 0, 0)}
+        Dim dNow As Date = Now
+        a.NextAlarm = dNow.AddDays(2)
+        a.RepeatFrequency = 2001
+        Assert.InRange(a.NextAlarm, dNow, dNow.AddHours(1))
+        Assert.Equal(20, a.NextAlarm.Minute)
+    End Sub
+
+    <Fact>
     Public Sub MonthlyUsesTheLastDayOfShortMonths()
-        Dim a As New clsAlarm With {.IsON = True, .Repeat = True, .NextAlarm = New Date(2026, 1, 31, 12, 0, 0),
+        Dim a As New clsAlarm With {.IsON = True, .Repeat = True, .RepeatFrequency = 2003,
             .MonthlyDayOfMonth = 31, .MonthlyAlarmTime = New Date(2000, 1, 1, 8, 0, 0)}
-        a.RepeatFrequency = 2003
+        a.NextAlarm = New Date(2026, 1, 31, 12, 0, 0)
+        a.SetNextAlarm()
         Assert.Equal(New Date(2026, 2, 28, 8, 0, 0), a.NextAlarm)
         Assert.Equal("31th (or Last)", a.MonthlyDayString)
         a.MonthlyDayOfMonth = 22

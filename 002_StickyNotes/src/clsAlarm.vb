@@ -27,14 +27,17 @@ Public Class clsAlarm
 
     Private iRepeatFrequency As Integer
 
-    ''' <summary>0 none chosen yet, 2001 hourly, 2002 daily, 2003 monthly. Every set recalculates NextAlarm.</summary>
+    ''' <summary>
+    ''' 0 none chosen yet, 2001 hourly, 2002 daily, 2003 monthly. Every set restarts the schedule
+    ''' from now: NextAlarm becomes the first time of the rule at or after now.
+    ''' </summary>
     Public Property RepeatFrequency As Integer
         Get
             Return iRepeatFrequency
         End Get
         Set(ByVal value As Integer)
             iRepeatFrequency = value
-            SetNextAlarm()
+            SetNextAlarm(Now)
         End Set
     End Property
 
@@ -54,12 +57,18 @@ Public Class clsAlarm
 
     ''' <summary>
     ''' Moves NextAlarm to the first time the repeat rule gives from the NextAlarm it holds on (a
-    ''' time that fits the rule stays). Without repeat, with no frequency or with no weekday for a
-    ''' daily repeat, NextAlarm stays as it is.
+    ''' time that fits the rule stays).
     ''' </summary>
     Public Sub SetNextAlarm()
+        SetNextAlarm(NextAlarm)
+    End Sub
+
+    ''' <summary>
+    ''' Moves NextAlarm to the first time the repeat rule gives at or after dFrom. Without repeat,
+    ''' with no frequency or with no weekday for a daily repeat, NextAlarm stays as it is.
+    ''' </summary>
+    Private Sub SetNextAlarm(ByVal dFrom As Date)
         If Not Repeat Then Return
-        Dim dFrom As Date = NextAlarm
         Select Case iRepeatFrequency
             Case FREQ_HOURLY
                 Dim iStart As Integer = HourlyStartTime.Hour, iEnd As Integer = HourlyEndTime.Hour
