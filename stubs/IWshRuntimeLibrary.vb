@@ -3,6 +3,7 @@
 ' that names its target.
 Namespace IWshRuntimeLibrary
 
+    <Runtime.InteropServices.ProgId("WScript.Shell")>
     Public Class WshShell
         Public Function CreateShortcut(ByVal sPath As String) As Object
             Return New WshShortcut(sPath)

@@ -450,6 +450,30 @@ Public Class NoteTests
     End Sub
 
     <Fact>
+    Public Sub LoadWhenComputerStartsFallsBackToAStartupShortcutWhereTheRunValueCannotBeWritten()
+        UI.Run(Sub()
+                   Dim d As snDash = Nothing
+                   Dim f As fNote = StartLicensed(d)
+                   Dim sRunDir As String = "/etc/mono/registry/LocalMachine/software/microsoft/windows/currentversion/run"
+                   Dim sLink As String = Environment.GetFolderPath(Environment.SpecialFolder.Startup) + "\Sticky Notes.lnk"
+                   CommonLibrary.modCommon.RegValueRemove(CommonLibrary.modCommon.RegistryRootKeys.HKEY_LOCAL_MACHINE, "SOFTWARE\Microsoft\Windows\CurrentVersion\Run", "Sticky Notes", Environment.Is64BitOperatingSystem)
+                   If IO.Directory.Exists(sRunDir) Then IO.Directory.Move(sRunDir, sRunDir & ".saved")
+                   IO.File.WriteAllText(sRunDir, "")
+                   Try
+                       d.ProcCommand_Local(TNoteCommand.tRunAtStart, f.iKey)
+                       Assert.True(IO.File.Exists(sLink))
+                       Assert.Contains(Application.ExecutablePath, IO.File.ReadAllText(sLink))
+                       Assert.True(f.Note.RunAtStartup)
+                       Assert.True(d.ProcCommand_Local(TNoteCommand.tRunAtStartup, f.iKey))
+                   Finally
+                       If IO.File.Exists(sLink) Then IO.File.Delete(sLink)
+                       IO.File.Delete(sRunDir)
+                       If IO.Directory.Exists(sRunDir & ".saved") Then IO.Directory.Move(sRunDir & ".saved", sRunDir)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LockedNoteDisablesMostMenuItems()
         UI.Run(Sub()
                    Dim d As snDash = Start()

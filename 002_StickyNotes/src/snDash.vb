@@ -851,9 +851,7 @@ Public Class snDash
         'Adds Shortcut to application file in Windows Start-up folder.
 
         Try
-            Dim guidWSH As New Guid("72C24DD5-D70A-438B-8A42-98424B88AFB8")
-            Dim shortcutVar As Type = Type.GetTypeFromCLSID(guidWSH)
-            Dim shell As IWshRuntimeLibrary.WshShell = CType(Activator.CreateInstance(shortcutVar), _
+            Dim shell As IWshRuntimeLibrary.WshShell = CType(CreateObject("WScript.Shell"), _
                           IWshRuntimeLibrary.WshShell)
 
             Dim sPath As String = Environment.GetFolderPath(Environment.SpecialFolder.Startup) + "\" + Application.ProductName + ".lnk"
