@@ -49,6 +49,23 @@ Public Class AlarmTests
                    f.mnuCA_Reschedule.PerformClick()
                    Assert.True(f.Note.Alarm.IsON)
                    Assert.Equal(a.NextAlarm, f.Note.Alarm.NextAlarm)
+
+                   Dim dOnce As Date = Today.AddDays(2).AddHours(20)
+                   f.Note.Alarm = New clsAlarm With {.IsON = True, .NextAlarm = dOnce}
+                   OnDialog(Of wizAlarm)(Sub(w) Click(w.picSave))
+                   f.mnuCA_Reschedule.PerformClick()
+                   Assert.Equal(dOnce, f.Note.Alarm.NextAlarm)
+                   Dim aHours As Integer() = Nothing
+                   OnDialog(Of wizAlarm)(Sub(w)
+                                             Click(w.picRepeat)
+                                             Click(w.picHourly)
+                                             w.dtpHStartHour.Value = Today.AddHours(12)
+                                             w.dtpHEndHour.Value = Today.AddHours(10)
+                                             aHours = {w.oAlarm.HourlyStartTime.Hour, w.oAlarm.HourlyEndTime.Hour}
+                                             Click(w.picCancel)
+                                         End Sub)
+                   f.mnuCA_Reschedule.PerformClick()
+                   Assert.Equal({9, 10}, aHours)
                End Sub)
     End Sub
 
@@ -81,6 +98,9 @@ Public Class AlarmTests
                    f.txNoteRT.Text = "wake up"
                    f.Note.TopMost = False
                    f.Note.Alarm = New clsAlarm With {.IsON = True, .NextAlarm = Now.AddMinutes(-1), .SoundFile = "Rooster.mp3"}
+                   f.SoundAlarm()
+                   Assert.True(d.MediaPlayer.IsPlaying)
+                   f.mnuCA_Mute.PerformClick()
                    f.mnuCCloseCurrent.PerformClick()
                    Assert.False(d.NoteGUIs.ContainsKey(0))
                    Hidden.Call(d, "tmrAlarmMaster_Tick", d.tmrAlarmMaster, EventArgs.Empty)

@@ -60,10 +60,18 @@ Public Class ModelTests
                    Assert.Equal(2002, r.Alarm.RepeatFrequency)
                    Assert.Equal(n.Alarm.NextAlarm, r.Alarm.NextAlarm)
                    Assert.Equal(DayOfWeek.Wednesday, r.Alarm.DailyDays(3))
-                   IO.File.WriteAllText(sPath, "not notes")
+                   Hidden.Call(d, "SaveNotes", New SortedDictionary(Of Integer, sNote) From {{0, New OtherNote}}, sPath)
+                   OnMessageBox("OK")
                    Assert.Empty(CType(Hidden.Call(d, "ReadNotes", sPath), SortedDictionary(Of Integer, sNote)))
                    IO.File.Delete(sPath)
+                   IO.File.Delete(sPath & ".bad")
                End Sub)
     End Sub
+
+    ''' <summary>A type from outside the program, which the notes file must not make.</summary>
+    <Serializable>
+    Public Class OtherNote
+        Inherits sNote
+    End Class
 
 End Class

@@ -399,6 +399,7 @@ Partial Public Class fNote
             End If
 
             szResult = grMain.MeasureString(txNoteRT.Text, txNoteRT.Font)
+            grMain.Dispose()
 
             ' Width is converted by rounding, and height by the implicit Single-to-Integer
             ' conversion. If anything throws, the function returns Size 0x0, and SynchTextBox then
@@ -438,7 +439,7 @@ Partial Public Class fNote
         ''   sf rt arrow = 5 
         ''   sf registered = 18 
         ''   sf trademark = 20 
-        ''   sf degree = 19 
+        ''   sf euro = 19 
         ''
 
         Try
@@ -610,7 +611,7 @@ Partial Public Class fNote
 
                     'The idea is to place the caret in front of the first new, 
                     'otherwise wordwrap may shift its position automatically
-                    If txNoteRT.SelectionLength = txNoteRT.Text.Length Then Note.CursorPosition = txNoteRT.SelectionStart
+                    If txNoteRT.SelectionLength = 0 Then Note.CursorPosition = txNoteRT.SelectionStart
 
                 End If
 

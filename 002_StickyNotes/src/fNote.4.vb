@@ -150,7 +150,7 @@ Partial Public Class fNote
                     Me.MinimumSize = New Size(300, 150)
 
                     'Scale down if taller than screen area
-                    If Me.Height > cNote.ScreenArea.Height Then cNote.Size = New Size(cNote.Size.Width, cNote.ScreenArea.Height)
+                    If cNote.Size.Height > cNote.ScreenArea.Height Then cNote.Size = New Size(cNote.Size.Width, cNote.ScreenArea.Height)
 
                     'Adjust Top to make sure title bar is visible at all times, always show at least a portion of the form
                     If Me.Top + cNote.Size.Height > cNote.ScreenArea.Y + cNote.ScreenArea.Height Then Me.Top = cNote.ScreenArea.Y + cNote.ScreenArea.Height - cNote.Size.Height

@@ -327,7 +327,6 @@ Partial Public Class fNote
             ' CRLF pairs are folded to LF first, so every line break is one character and the
             ' indices line up with a single split.
             Dim text As String = txNoteRT.Text.Replace(vbCrLf, vbLf)
-            Dim endsWithNewLine As Boolean = text.EndsWith(vbLf)
             Dim parts As String() = text.Split(ControlChars.Lf)
 
             For k As Integer = 0 To parts.Length - 1
@@ -335,10 +334,8 @@ Partial Public Class fNote
             Next
 
             ' The split drops the separators, so a line feed is added back to every part. The last
-            ' part loses it again unless the text really ended with one.
-            If Not endsWithNewLine Then
-                parts(parts.Length - 1) = parts(parts.Length - 1).TrimEnd(ControlChars.Lf)
-            End If
+            ' part loses it again: it never had one, and it is empty when the text ended with one.
+            parts(parts.Length - 1) = parts(parts.Length - 1).TrimEnd(ControlChars.Lf)
 
             Dim pos As Integer = 0
             For l As Integer = 0 To parts.Length - 1
@@ -615,11 +612,7 @@ Partial Public Class fNote
 
     Friend Sub SoundAlarm()
         Try
-            Dim player As New System.Media.SoundPlayer()
-            player.SoundLocation = "C:\Data\_FormArt\_StickyNotes\Alarms\Selected\Default.mp3"
-            player.Load()
-            player.Play()
-            player.Dispose()
+            My.Forms.snDash.SoundAlarm(Note.Alarm.SoundFile, iKey)
         Catch ex As Exception
         End Try
     End Sub

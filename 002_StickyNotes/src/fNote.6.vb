@@ -13,9 +13,9 @@ Partial Public Class fNote
                 ' With a 1920x1040 area at the origin, Top above 1010 or Left above 1870 moves the
                 ' note to Top 346, Left 1440.
                 If Top < Note.ScreenArea.Top OrElse Left < Note.ScreenArea.Left OrElse
-                    Top > Note.ScreenArea.Height - 30 OrElse Left > Note.ScreenArea.Width - 50 Then
-                    Top = Note.ScreenArea.Height \ 3
-                    Left = (3 * Note.ScreenArea.Width) \ 4
+                    Top > Note.ScreenArea.Bottom - 30 OrElse Left > Note.ScreenArea.Right - 50 Then
+                    Top = Note.ScreenArea.Top + Note.ScreenArea.Height \ 3
+                    Left = Note.ScreenArea.Left + (3 * Note.ScreenArea.Width) \ 4
                 End If
             End If
         Catch ex As Exception

@@ -105,6 +105,7 @@ Public Class picSound
 			' Shows the hover icon because the pointer is still over the button when the click
 			' lands.
 			picClose.Image = My.Resources.btnCancel_XRed30_MOver
+			StopSound()
 			' Set the Result property of the form to allow parent to determine what happened with the form.
 			Me.DialogResult = Windows.Forms.DialogResult.Cancel
 		Catch ex As Exception
@@ -173,6 +174,7 @@ Public Class picSound
 		Try
 			Dim currPB As PictureBox = CType(sender, PictureBox)
 			currPB.Image = My.Resources.btnOK_CheckGreen30_MOver
+			StopSound()
 			' Set the Result property of the form to allow parent to determine what happened with the form.
 			Me.DialogResult = Windows.Forms.DialogResult.OK
 		Catch ex As Exception
@@ -237,9 +239,9 @@ Public Class picSound
 				Case Else
 					sLocalRef = sFile
 			End Select
-			' An empty or missing file throws into this method's own Catch. Nothing plays, Source
-			' keeps its previous value, bPaused is not touched, and the exception never reaches
-			' the caller.
+			' An empty or missing file throws into this method's own Catch. Nothing plays: the
+			' Catch stops the player, clears Source and shows play on every button, and the
+			' exception never reaches the caller.
 			If sLocalRef.Trim.Length = 0 OrElse Not File.Exists(sLocalRef) Then Throw New ArgumentException("Invalid sound file path (84)")
 			' The Uri is built from a local path with backslashes turned into forward slashes,
 			' e.g. C:\App\Rooster.mp3 becomes C:/App/Rooster.mp3. The button handlers read
@@ -249,7 +251,8 @@ Public Class picSound
 			mElement.Play()
 			bPaused = False
 		Catch ex As Exception
-
+			StopSound()
+			mElement.Source = Nothing
 		End Try
 		' 5/29/2014
 	End Sub

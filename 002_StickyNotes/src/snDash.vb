@@ -319,25 +319,55 @@ Public Class snDash
                 Return New SortedDictionary(Of Integer, sNote)
             End If
             Dim aFormatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+            aFormatter.Binder = New NotesBinder
 
-            Dim sFile As IO.FileStream = File.OpenRead(sPath)
+            Using sFile As IO.FileStream = File.OpenRead(sPath)
 
-            Dim cNotes As SortedDictionary(Of Integer, sNote) = DirectCast(aFormatter.Deserialize(sFile), SortedDictionary(Of Integer, sNote))
-            sFile.Close()
-            Return cNotes
+                Dim cNotes As SortedDictionary(Of Integer, sNote) = DirectCast(aFormatter.Deserialize(sFile), SortedDictionary(Of Integer, sNote))
+                Return cNotes
+            End Using
         Catch ex As Exception
+            ' The next save would overwrite the file, so a copy is kept and the user is told.
+            File.Copy(sPath, sPath + ".bad", True)
+            MsgBox("The saved notes could not be read (" + ex.Message + "). A copy is kept in " + sPath + ".bad")
             Return New SortedDictionary(Of Integer, sNote)
         End Try
     End Function
+
+    ''' <summary>
+    ''' Lets ReadNotes make only the types that SaveNotes writes: the notes and their alarms, fonts,
+    ''' colours, points and sizes, and the collections that hold them. Any other type is refused.
+    ''' </summary>
+    Private Class NotesBinder
+        Inherits System.Runtime.Serialization.SerializationBinder
+
+        Private Shared ReadOnly aTypes As Type() = {GetType(String), GetType(Date), GetType(sNote), GetType(clsAlarm), GetType(Point), GetType(Size), GetType(Rectangle), GetType(Color), GetType(Font)}
+        Private Shared ReadOnly aGenerics As String() = {"System.Collections.Generic.SortedDictionary`2", "System.Collections.Generic.SortedDictionary`2+KeyValuePairComparer",
+            "System.Collections.Generic.TreeSet`1", "System.Collections.Generic.KeyValuePair`2", "System.Collections.Generic.Dictionary`2",
+            "System.Collections.Generic.GenericComparer`1", "System.Collections.Generic.GenericEqualityComparer`1"}
+
+        Public Overrides Function BindToType(ByVal sAssemblyName As String, ByVal sTypeName As String) As Type
+            Dim t As Type = Type.GetType(sTypeName + ", " + sAssemblyName)
+            If IsNothing(t) OrElse Not Allowed(t) Then Throw New System.Runtime.Serialization.SerializationException("Not a notes type: " + sTypeName)
+            Return t
+        End Function
+
+        Private Shared Function Allowed(ByVal t As Type) As Boolean
+            If t.IsArray Then Return Allowed(t.GetElementType)
+            If t.IsGenericType Then Return aGenerics.Contains(t.GetGenericTypeDefinition.FullName) AndAlso t.GetGenericArguments.All(AddressOf Allowed)
+            Return t.IsPrimitive OrElse t.IsEnum OrElse aTypes.Contains(t)
+        End Function
+    End Class
     Private Function SaveNotes(ByVal cNotes As SortedDictionary(Of Integer, sNote), ByVal sPath As String) As Boolean
         Try
             Dim aFormatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
-            Dim sFile As IO.FileStream = File.Open(sPath, FileMode.Create)
-            sFile.Seek(0, SeekOrigin.End)
-            aFormatter.Serialize(sFile, cNotes)
-            sFile.Close()
+            Using sFile As IO.FileStream = File.Open(sPath, FileMode.Create)
+                sFile.Seek(0, SeekOrigin.End)
+                aFormatter.Serialize(sFile, cNotes)
+            End Using
             Return True
         Catch ex As Exception
+            MsgBox("The notes could not be saved (" + ex.Message + ").")
             Return False
 
         End Try
@@ -619,7 +649,12 @@ Public Class snDash
             Dim cNotes As SortedDictionary(Of Long, Integer) = New SortedDictionary(Of Long, Integer)
             For Each kvN As KeyValuePair(Of Integer, sNote) In Me.Notes
                 If (iKey <> kvN.Key) Then
-                    cNotes.Add(kvN.Value.UpdatedDate.Ticks, kvN.Key)
+                    ' Notes updated at the same moment get the next free, earlier tick.
+                    Dim lTicks As Long = kvN.Value.UpdatedDate.Ticks
+                    Do While cNotes.ContainsKey(lTicks)
+                        lTicks -= 1
+                    Loop
+                    cNotes.Add(lTicks, kvN.Key)
                 End If
             Next
             Return cNotes
@@ -751,6 +786,7 @@ Public Class snDash
                 Throw New System.ApplicationException("225")
             End If
             bIs800Wide = (g.DpiX > 96) Or (pRes.Width = 800)
+            g.Dispose()
             If bIs800Wide Then
 
                 Dim lblSample As New Label
@@ -788,8 +824,8 @@ Public Class snDash
                         End If
                         If oCntl.Name.ToLower.StartsWith("sbarstri") Then
                             Try
-                                For Each oItm In (CType(oCntl, StatusStrip).Items)
-                                    oCntl.Font = New Font(oCntl.Font.Name, oCntl.Font.Size - 1, oCntl.Font.Style)
+                                For Each oItm As ToolStripItem In (CType(oCntl, StatusStrip).Items)
+                                    oItm.Font = New Font(oItm.Font.Name, oItm.Font.Size - 1, oItm.Font.Style)
                                 Next
                             Catch ex As Exception
                             End Try
@@ -1002,7 +1038,7 @@ Public Class snDash
     End Sub
     Private mElement As System.Windows.Controls.MediaElement
 
-    Private Sub SoundAlarm(ByVal sFile As String, ByVal iSKey As Integer)
+    Friend Sub SoundAlarm(ByVal sFile As String, ByVal iSKey As Integer)
         Try
 
             Dim sFullPath As String

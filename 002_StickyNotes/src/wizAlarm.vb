@@ -157,6 +157,8 @@ Public Class wizAlarm
                 i += 1
             Loop Until i > 59
             Dim dd As Date = Now.AddMinutes(-2)
+            ' An alarm still to come keeps its own time.
+            If oAlarm.NextAlarm > Now Then dd = oAlarm.NextAlarm
             ' Assigning Value raises the pickers' ValueChanged handlers, which write this time
             ' into oAlarm.NextAlarm when it differs. SyncGUI then shows whatever NextAlarm ends up
             ' as.
@@ -773,7 +775,7 @@ Public Class wizAlarm
                 If oAlarm.HourlyEndTime.Hour <> dtpHEndHour.Value.Hour OrElse oAlarm.HourlyEndTime.Minute <> dtpHEndHour.Value.Minute OrElse oAlarm.HourlyEndTime.Second <> dtpHEndHour.Value.Second Then
                     oAlarm.HourlyEndTime = dtpHEndHour.Value
                 End If
-                If dtpHStartHour.Value.Hour >= dtpHEndHour.Value.Hour Then dtpHStartHour.Value = dtpHEndHour.Value.AddHours(1)
+                If dtpHStartHour.Value.Hour >= dtpHEndHour.Value.Hour Then dtpHStartHour.Value = dtpHEndHour.Value.AddHours(-1)
                 oAlarm.RepeatFrequency = oAlarm.RepeatFrequency
                 SyncGUI()
             End If
