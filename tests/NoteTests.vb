@@ -544,7 +544,7 @@ Public Class DialogDragTests
                               End Sub
                    Dim t As New tipScreen()
                    Drag(t, t.lbDragBar)
-                   Dim c As New dlgFontColor With {.sSeletedColor = "", .fntNoteFont = New Font(FontFamily.GenericSansSerif, 10)}
+                   Dim c As New dlgFontColor With {.sSelectedColor = "", .fntNoteFont = New Font(FontFamily.GenericSansSerif, 10)}
                    Drag(c, c.lbHead)
                    Dim w As New wizAlarm With {.oAlarm = New clsAlarm}
                    Drag(w, w.lbHead)

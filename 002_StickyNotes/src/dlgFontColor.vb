@@ -9,7 +9,7 @@ Public Class dlgFontColor
     ''' comparison below is a plain string match on that form. A colour name such as "Yellow"
     ''' matches no swatch and is reset to the first yellow.
     ''' </summary>
-    Friend sSeletedColor As String
+    Friend sSelectedColor As String
     ''' <summary>
     ''' Must be non-Nothing before the form loads. Otherwise SynchSelection stops at the lbFont line
     ''' and picFont_Click fails before the FontDialog opens, with both exceptions swallowed.
@@ -32,7 +32,7 @@ Public Class dlgFontColor
 
 #Region "Move Form"
     Private Sub lbHead_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        pntMStart = lbHead.PointToScreen(New Point(e.X, e.Y))
+        pntMStart = lbHead.PointToScreen(e.Location)
         pntFStart = Me.Location
         bDrag = True
     End Sub
@@ -43,14 +43,14 @@ Public Class dlgFontColor
                 ' e.X and e.Y are relative to lbHead, which moves with the form. Converting to
                 ' screen coordinates keeps the offset measured against a fixed origin, so the
                 ' window does not jitter as it moves.
-                Dim pnt As Point = Me.lbHead.PointToScreen(New Point(e.X, e.Y))
+                Dim pnt As Point = Me.lbHead.PointToScreen(e.Location)
                 Dim dX As Integer = pnt.X - pntMStart.X
                 ' The new position is the form's start plus the mouse's travel. With a screen
                 ' anchor of (500, 300), a form start of (400, 250) and the mouse now at (530,
                 ' 290), Left becomes 430 and Top becomes 240.
-                Me.Left = CInt(pntFStart.X + dX)
+                Me.Left = pntFStart.X + dX
                 Dim dY As Integer = pnt.Y - pntMStart.Y
-                Me.Top = CInt(pntFStart.Y + dY)
+                Me.Top = pntFStart.Y + dY
             End If
         Catch ex As Exception
 
@@ -78,7 +78,7 @@ Public Class dlgFontColor
     Private Sub picYellow01_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picYellow01.Click
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
-            sSeletedColor = Color.FromArgb(255, 255, 255, 215).Name
+            sSelectedColor = Color.FromArgb(255, 255, 255, 215).Name
             SynchSelection()
         Catch ex As Exception
 
@@ -116,7 +116,7 @@ Public Class dlgFontColor
     Private Sub picYellow01_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles picYellow01.MouseLeave
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
-            Select Case sSeletedColor
+            Select Case sSelectedColor
                 Case Color.FromArgb(255, 255, 255, 215).Name
                     pic.Image = My.Resources.btnSNoteColor_Y01_Selected
                 Case Else
@@ -150,7 +150,7 @@ Public Class dlgFontColor
     Private Sub picYellow02_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles picYellow02.MouseLeave
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
-            Select Case sSeletedColor
+            Select Case sSelectedColor
                 Case Color.FromArgb(255, 240, 240, 220).Name
                     pic.Image = My.Resources.btnSNoteColor_Y02_Selected
                 Case Else
@@ -184,7 +184,7 @@ Public Class dlgFontColor
     Private Sub picBLUE01_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles picBlue01.MouseLeave
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
-            Select Case sSeletedColor
+            Select Case sSelectedColor
                 Case Color.FromArgb(255, 235, 250, 255).Name
                     pic.Image = My.Resources.btnSNoteColor_B01_Selected
                 Case Else
@@ -218,7 +218,7 @@ Public Class dlgFontColor
     Private Sub picBLUE02_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles picBlue02.MouseLeave
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
-            Select Case sSeletedColor
+            Select Case sSelectedColor
                 Case Color.FromArgb(255, 200, 255, 255).Name
                     pic.Image = My.Resources.btnSNoteColor_B02_Selected
                 Case Else
@@ -252,7 +252,7 @@ Public Class dlgFontColor
     Private Sub picGREEN01_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles picGreen01.MouseLeave
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
-            Select Case sSeletedColor
+            Select Case sSelectedColor
                 Case Color.FromArgb(255, 230, 245, 230).Name
                     pic.Image = My.Resources.btnSNoteColor_G01_Selected
                 Case Else
@@ -286,7 +286,7 @@ Public Class dlgFontColor
     Private Sub picGREEN02_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles picGreen02.MouseLeave
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
-            Select Case sSeletedColor
+            Select Case sSelectedColor
                 Case Color.FromArgb(255, 220, 255, 215).Name
                     pic.Image = My.Resources.btnSNoteColor_G02_Selected
                 Case Else
@@ -320,7 +320,7 @@ Public Class dlgFontColor
     Private Sub picPINK01_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles picPink01.MouseLeave
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
-            Select Case sSeletedColor
+            Select Case sSelectedColor
                 Case Color.FromArgb(255, 255, 240, 240).Name
                     pic.Image = My.Resources.btnSNoteColor_P01_Selected
                 Case Else
@@ -354,7 +354,7 @@ Public Class dlgFontColor
     Private Sub picPINK02_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles picPink02.MouseLeave
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
-            Select Case sSeletedColor
+            Select Case sSelectedColor
                 Case Color.FromArgb(255, 255, 240, 250).Name
                     pic.Image = My.Resources.btnSNoteColor_P02_Selected
                 Case Else
@@ -371,7 +371,7 @@ Public Class dlgFontColor
             ' Reset the pressed image from MouseDown before the form closes.
             pic.Image = My.Resources.btnCancel_XRed30
             ' On a form shown with ShowDialog, setting DialogResult closes it and returns Cancel.
-            ' The caller should then ignore sSeletedColor and fntNoteFont.
+            ' The caller should then ignore sSelectedColor and fntNoteFont.
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Catch ex As Exception
 
@@ -432,7 +432,7 @@ Public Class dlgFontColor
     Private Sub picBlue02_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picBlue02.Click
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
-            sSeletedColor = Color.FromArgb(255, 200, 255, 255).Name
+            sSelectedColor = Color.FromArgb(255, 200, 255, 255).Name
             SynchSelection()
         Catch ex As Exception
 
@@ -470,7 +470,7 @@ Public Class dlgFontColor
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
             pic.Image = My.Resources.btnOK_CheckGreen30
-            ' Closes the dialog with OK. sSeletedColor and fntNoteFont are the result.
+            ' Closes the dialog with OK. sSelectedColor and fntNoteFont are the result.
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Catch ex As Exception
 
@@ -513,7 +513,7 @@ Public Class dlgFontColor
     End Sub
 
     ''' <summary>
-    ''' Makes the eight swatches match sSeletedColor and shows the current font in lbFont. Every
+    ''' Makes the eight swatches match sSelectedColor and shows the current font in lbFont. Every
     ''' branch sets all eight swatches, so exactly one shows its Selected image and is disabled. A
     ''' disabled PictureBox raises no mouse events, so clicking or hovering the chosen swatch
     ''' changes nothing.
@@ -522,7 +522,7 @@ Public Class dlgFontColor
         Try
             ' String match on the hex Name, so the order of the cases does not matter. The eight
             ' literals must stay distinct.
-            Select Case sSeletedColor
+            Select Case sSelectedColor
                 Case Color.FromArgb(255, 255, 255, 215).Name
                     'selected yellow
                     picYellow01.Image = My.Resources.btnSNoteColor_Y01_Selected
@@ -670,7 +670,7 @@ Public Class dlgFontColor
                 ' Covers Nothing, an empty string and any value not among the eight.
                 Case Else
                     'default yellow
-                    sSeletedColor = Color.FromArgb(255, 255, 255, 215).Name
+                    sSelectedColor = Color.FromArgb(255, 255, 255, 215).Name
                     picYellow01.Image = My.Resources.btnSNoteColor_Y01_Selected
                     picYellow01.Enabled = False
                     picYellow02.Image = My.Resources.btnSNoteColor_Y02
@@ -706,7 +706,7 @@ Public Class dlgFontColor
     Private Sub picPink01_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picPink01.Click
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
-            sSeletedColor = Color.FromArgb(255, 255, 240, 240).Name
+            sSelectedColor = Color.FromArgb(255, 255, 240, 240).Name
             SynchSelection()
         Catch ex As Exception
 
@@ -716,7 +716,7 @@ Public Class dlgFontColor
     Private Sub picGreen02_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picGreen02.Click
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
-            sSeletedColor = Color.FromArgb(255, 220, 255, 215).Name
+            sSelectedColor = Color.FromArgb(255, 220, 255, 215).Name
             SynchSelection()
         Catch ex As Exception
 
@@ -726,7 +726,7 @@ Public Class dlgFontColor
     Private Sub picYellow02_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picYellow02.Click
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
-            sSeletedColor = Color.FromArgb(255, 240, 240, 220).Name
+            sSelectedColor = Color.FromArgb(255, 240, 240, 220).Name
             SynchSelection()
         Catch ex As Exception
 
@@ -736,7 +736,7 @@ Public Class dlgFontColor
     Private Sub picBlue01_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picBlue01.Click
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
-            sSeletedColor = Color.FromArgb(255, 235, 250, 255).Name
+            sSelectedColor = Color.FromArgb(255, 235, 250, 255).Name
             SynchSelection()
         Catch ex As Exception
 
@@ -746,7 +746,7 @@ Public Class dlgFontColor
     Private Sub picPink02_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picPink02.Click
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
-            sSeletedColor = Color.FromArgb(255, 255, 240, 250).Name
+            sSelectedColor = Color.FromArgb(255, 255, 240, 250).Name
             SynchSelection()
         Catch ex As Exception
 
@@ -756,7 +756,7 @@ Public Class dlgFontColor
     Private Sub picGreen01_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picGreen01.Click
         Try
             Dim pic As PictureBox = CType(sender, PictureBox)
-            sSeletedColor = Color.FromArgb(255, 230, 245, 230).Name
+            sSelectedColor = Color.FromArgb(255, 230, 245, 230).Name
             SynchSelection()
         Catch ex As Exception
 
