@@ -16,7 +16,7 @@ Public Class tipScreen
     End Sub
 
     Private Sub lbDragBar_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
-        pntMStart = lbDragBar.PointToScreen(New Point(e.X, e.Y))
+        pntMStart = lbDragBar.PointToScreen(e.Location)
         pntFStart = Me.Location
         bDrag = True
     End Sub
@@ -29,7 +29,7 @@ Public Class tipScreen
                 ' label-relative coordinates would shift under the pointer during the drag. For
                 ' example, a start of (500,300) with the form at (400,250) and the pointer now at
                 ' (520,310) places the form at (420,260).
-                Dim pMove As Point = lbDragBar.PointToScreen(New Point(e.X, e.Y))
+                Dim pMove As Point = lbDragBar.PointToScreen(e.Location)
                 Dim iXDif As Integer = pMove.X - pntMStart.X
                 Me.Left = pntFStart.X + iXDif
                 Dim iYDif As Integer = pMove.Y - pntMStart.Y

@@ -23,7 +23,7 @@ Partial Public Class fNote
 
     Private Sub picSize_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picSize.MouseDown
         If e.Button <> Windows.Forms.MouseButtons.Left Then Return
-        pntSizeMStart = New Point(MousePosition.X, MousePosition.Y)
+        pntSizeMStart = MousePosition
         szFStartSize = Me.Size
         bSizeDrag = True
     End Sub
@@ -38,7 +38,7 @@ Partial Public Class fNote
                 ' text change.
                 Note.AutoSize = False
 
-                Dim MouseLoc As Point = New Point(MousePosition.X, MousePosition.Y)
+                Dim MouseLoc As Point = MousePosition
 
                 Dim screenArea As Rectangle = Screen.FromPoint(MousePosition).WorkingArea
                 Dim snapWidth As Integer = 20
@@ -84,7 +84,7 @@ Partial Public Class fNote
         Try
             If e.Button = Windows.Forms.MouseButtons.Left AndAlso bSizeDrag Then
 
-                Dim MouseLoc As Point = New Point(MousePosition.X, MousePosition.Y)
+                Dim MouseLoc As Point = MousePosition
 
                 Dim screenArea As Rectangle = Screen.FromPoint(MousePosition).WorkingArea
                 Dim snapWidth As Integer = 20
@@ -218,7 +218,7 @@ Partial Public Class fNote
 
             ''- clean up leading and trailing carriage returns, which in some cases show up in RichTextBox Text property
 
-            sHeader = txNoteRT.Text.Trim.Trim(CType(Microsoft.VisualBasic.vbCr, Char)).Trim(CType(vbCr, Char))
+            sHeader = txNoteRT.Text.Trim.Trim(ControlChars.Cr)
 
             ' Line breaks become LF only, so the first-line cut below finds a single break
             ' character.
@@ -226,8 +226,8 @@ Partial Public Class fNote
             sHeader = sHeader.Replace(vbNewLine, Microsoft.VisualBasic.vbLf)
             ''-
 
-            If sHeader.IndexOf(CType(vbLf, Char)) > -1 Then
-                sHeader = sHeader.Substring(0, sHeader.IndexOf(CType(vbLf, Char)))
+            If sHeader.IndexOf(ControlChars.Lf) > -1 Then
+                sHeader = sHeader.Substring(0, sHeader.IndexOf(ControlChars.Lf))
             End If
 
             ' The title is capped at 1500 characters.
@@ -345,7 +345,7 @@ Partial Public Class fNote
             ' earlier height.
             If Me.Height <> 26 Then
 
-                Note.Size = New Size(Me.Width, Me.Height)
+                Note.Size = Me.Size
 
             Else
 
@@ -539,8 +539,7 @@ Partial Public Class fNote
 
         Try
 
-            Dim ClickLocation As New Point(e.X, e.Y)
-            Dim char_index As Integer = txNoteRT.GetCharIndexFromPosition(ClickLocation)
+            Dim char_index As Integer = txNoteRT.GetCharIndexFromPosition(e.Location)
 
             'ensure the cursor snaps to nearest character
             If txNoteRT.SelectionStart <> char_index Then
@@ -883,7 +882,7 @@ Partial Public Class fNote
         Try
 
             dlgCF = New dlgFontColor
-            dlgCF.sSeletedColor = Note.BackColor.Name
+            dlgCF.sSelectedColor = Note.BackColor.Name
             ' The dialog gets a copy of the font, not the text box's own Font object.
             dlgCF.fntNoteFont = New Font(txNoteRT.Font.Name, txNoteRT.Font.Size, txNoteRT.Font.Style)
 
@@ -891,7 +890,7 @@ Partial Public Class fNote
 
                 Note.Font = New Font(dlgCF.fntNoteFont.Name, dlgCF.fntNoteFont.Size, dlgCF.fntNoteFont.Style)
 
-                Select Case dlgCF.sSeletedColor
+                Select Case dlgCF.sSelectedColor
 
                     ' Colors are matched by Name. For colors without a known name, Name is the
                     ' ARGB hex string, so FromArgb(255,255,255,215).Name is "ffffffd7". An

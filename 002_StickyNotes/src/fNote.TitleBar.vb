@@ -38,7 +38,7 @@ Partial Public Class fNote
     ''' </summary>
     Private Sub lbDragBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbHead.MouseDown
         If e.Button <> MouseButtons.Left Then Return
-        pntMStart = lbHead.PointToScreen(New Point(e.X, e.Y))
+        pntMStart = lbHead.PointToScreen(e.Location)
         pntFStart = Me.Location
         bDrag = True
     End Sub
@@ -59,12 +59,12 @@ Partial Public Class fNote
                 ' corners to the top and bottom strips. For a 1920x1040 area at 0,0: left
                 ' (0,20,20,1000), right (1900,20,20,1000), top (0,0,1920,20), bottom
                 ' (0,1020,1920,20).
-                lBound = New Rectangle(sBound.X, sBound.Y + thresh, thresh, CInt(sBound.Height - thresh * 2))
-                rBound = New Rectangle(sBound.X + sBound.Width - thresh, sBound.Y + thresh, thresh, CInt(sBound.Height - thresh * 2))
+                lBound = New Rectangle(sBound.X, sBound.Y + thresh, thresh, sBound.Height - thresh * 2)
+                rBound = New Rectangle(sBound.X + sBound.Width - thresh, sBound.Y + thresh, thresh, sBound.Height - thresh * 2)
                 tBound = New Rectangle(sBound.X, sBound.Y, sBound.Width, thresh)
                 bBound = New Rectangle(sBound.X, sBound.Y + sBound.Height - thresh, sBound.Width, thresh)
 
-                p = lbHead.PointToScreen(New Point(e.X, e.Y)) 'convert to screen values for comparison... easy and saves a lot of math.
+                p = lbHead.PointToScreen(e.Location) 'convert to screen values for comparison... easy and saves a lot of math.
 
                 ' Each test reaches 10 px past the outer edge, so the zone still matches when the
                 ' cursor is pushed off the working area. With the example, the right zone is 1900
@@ -106,25 +106,25 @@ Partial Public Class fNote
 
                 thresh = 20
 
-                lBound = New Rectangle(sBound.X, sBound.Y + thresh, thresh, CInt(sBound.Height - thresh * 2))
-                rBound = New Rectangle(sBound.X + sBound.Width - thresh, sBound.Y + thresh, thresh, CInt(sBound.Height - thresh * 2))
+                lBound = New Rectangle(sBound.X, sBound.Y + thresh, thresh, sBound.Height - thresh * 2)
+                rBound = New Rectangle(sBound.X + sBound.Width - thresh, sBound.Y + thresh, thresh, sBound.Height - thresh * 2)
                 tBound = New Rectangle(sBound.X, sBound.Y, sBound.Width, thresh)
                 bBound = New Rectangle(sBound.X, sBound.Y + sBound.Height - thresh, sBound.Width, thresh)
 
-                p = lbHead.PointToScreen(New Point(e.X, e.Y)) 'convert to screen values for comparison... easy and saves a lot of math.
+                p = lbHead.PointToScreen(e.Location) 'convert to screen values for comparison... easy and saves a lot of math.
 
                 ' Right zone puts the form at the horizontal middle with half the width and full
                 ' height. A 1920x1040 area gives location (960,0) and size 960x1040.
                 If p.X > rBound.X AndAlso p.X < rBound.X + thresh + 10 AndAlso p.Y > rBound.Y AndAlso p.Y < rBound.Y + rBound.Height Then
                     Location = New Point(sBound.X + sBound.Width \ 2, sBound.Y)
-                    Note.Size = New Size(sBound.Width \ 2, CInt(sBound.Height))
+                    Note.Size = New Size(sBound.Width \ 2, sBound.Height)
                     Note.RolledUp = False
                     ' AutoSize is switched off with every snap, and double-clicking the header
                     ' turns it back on.
                     Note.AutoSize = False
                 ElseIf p.X > lBound.X - 10 AndAlso p.X < lBound.X + thresh AndAlso p.Y > lBound.Y AndAlso p.Y < lBound.Y + lBound.Height Then
-                    Location = New Point(sBound.X, sBound.Y)
-                    Note.Size = New Size(sBound.Width \ 2, CInt(sBound.Height))
+                    Location = sBound.Location
+                    Note.Size = New Size(sBound.Width \ 2, sBound.Height)
                     Note.RolledUp = False
                     Note.AutoSize = False
                 ElseIf p.X > bBound.X AndAlso p.X < bBound.X + bBound.Width AndAlso p.Y > bBound.Y AndAlso p.Y < bBound.Y + bBound.Height + 10 Then

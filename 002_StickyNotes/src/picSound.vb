@@ -41,7 +41,7 @@ Public Class picSound
 	End Sub
 
 	Private Sub lbHead_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-		pntMStart = lbHead.PointToScreen(New Point(e.X, e.Y))
+		pntMStart = lbHead.PointToScreen(e.Location)
 		pntFStart = Me.Location
 		bDrag = True
 	End Sub
@@ -54,10 +54,9 @@ Public Class picSound
 		Try
 			' While bDrag is false, pointer movement over the header is ignored.
 			If bDrag = True Then
-				Dim pntCur As New System.Drawing.Point(e.X, e.Y)
 				' e.X and e.Y are relative to lbHead, so they are converted to screen coordinates
 				' before being compared with the drag start.
-				Dim NewLoc As System.Drawing.Point = lbHead.PointToScreen(pntCur)
+				Dim NewLoc As System.Drawing.Point = lbHead.PointToScreen(e.Location)
 				' The form moves by how far the pointer has travelled since the drag began.
 				' Example: pntMStart (500, 300), pntFStart (400, 280), pointer now at screen (520,
 				' 310) gives Left 420 and Top 290. This holds only if pntMStart is in screen

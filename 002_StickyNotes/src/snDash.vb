@@ -118,10 +118,6 @@ Public Class snDash
                                                 .Alarm.NextAlarm = Now.AddMinutes(-1)
                                                 .Alarm.SetNextAlarm()
                                             End If
-                                        Else
-                                            If (.Alarm.NextAlarm < Now()) Then
-
-                                            End If
                                         End If
                                     End If
                                 End With
@@ -138,8 +134,6 @@ Public Class snDash
                             fN.Note = [oN].Value
                             fN.txNoteRT.Text = [oN].Value.Content
                             fN.iKey = [oN].Key
-                            Dim i As Integer = 1
-                            Dim y As Integer = 16
                             fN.SetDelegates(AddressOf Me.ProcCommand_Remote, AddressOf Me.CloseGUI_Remote, AddressOf Me.GetSortedKeys_Remote, AddressOf Me.GetKeyTitleRefs_Remote)
                             Me.NoteGUIs.Add([oN].Key, fN)
                         Next
@@ -184,8 +178,8 @@ Public Class snDash
                 If Me.Notes(iKey).RolledUp Then
                     iRowCount += 1
                     pKM = New Point(iWidth - iColAdj - Me.Notes(iKey).Size.Width, (iRowCount * 26))
-                    Me.NoteGUIs(iKey).Location = New Point(pKM.X, pKM.Y)
-                    Me.NoteGUIs(iKey).Size = New System.Drawing.Size(Me.Notes(iKey).Size.Width, Me.Notes(iKey).Size.Height)
+                    Me.NoteGUIs(iKey).Location = pKM
+                    Me.NoteGUIs(iKey).Size = Me.Notes(iKey).Size
                     If (iHeight - pKM.Y) < 30 Then
                         iRowCount = 0
                         iColAdj = iColAdj + 90
@@ -225,8 +219,8 @@ Public Class snDash
                     If (pNoteLoc.Y < Screen.PrimaryScreen.WorkingArea.Y) Then
                         pNoteLoc = New Point(pNoteLoc.X, Screen.PrimaryScreen.WorkingArea.Y)
                     End If
-                    Me.NoteGUIs(iKey).Location = New Point(pNoteLoc.X, pNoteLoc.Y)
-                    Me.NoteGUIs(iKey).Size = New System.Drawing.Size(Me.Notes(iKey).Size.Width, Me.Notes(iKey).Size.Height)
+                    Me.NoteGUIs(iKey).Location = pNoteLoc
+                    Me.NoteGUIs(iKey).Size = Me.Notes(iKey).Size
                 End If
                 Me.NoteGUIs(iKey).Show()
                 Me.NoteGUIs(iKey).txNoteRT.SelectionStart = Me.Notes(iKey).CursorPosition
@@ -254,7 +248,6 @@ Public Class snDash
             If Not Directory.Exists(sRef) Then
                 Directory.CreateDirectory(sRef)
             End If
-            Dim bFileWasCopied As Boolean = False
             If Not File.Exists(Me.ApplicationDataPath + "\Default.mp3") Then
                 If File.Exists(sRef + "\Default.mp3") Then
                     File.Copy(sRef + "\Default.mp3", Me.ApplicationDataPath + "\Default.mp3")
@@ -323,8 +316,7 @@ Public Class snDash
 
             Using sFile As IO.FileStream = File.OpenRead(sPath)
 
-                Dim cNotes As SortedDictionary(Of Integer, sNote) = DirectCast(aFormatter.Deserialize(sFile), SortedDictionary(Of Integer, sNote))
-                Return cNotes
+                Return DirectCast(aFormatter.Deserialize(sFile), SortedDictionary(Of Integer, sNote))
             End Using
         Catch ex As Exception
             ' The next save would overwrite the file, so a copy is kept and the user is told.
@@ -399,15 +391,15 @@ Public Class snDash
                     Me.NoteGUIs.Remove(iKey)
                     Me.Notes.Remove(iKey)
                     Dim iMax As Integer = -1
-                    Dim bDoNtExist As Boolean = False
+                    Dim bAnyVisible As Boolean = False
                     For Each kvGUI As KeyValuePair(Of Integer, fNote) In Me.NoteGUIs
                         If (kvGUI.Key > iMax) Then
                             iMax = kvGUI.Key
                         End If
-                        bDoNtExist = (bDoNtExist Or kvGUI.Value.Visible)
+                        bAnyVisible = (bAnyVisible Or kvGUI.Value.Visible)
 
                     Next
-                    If Not bDoNtExist Then
+                    If Not bAnyVisible Then
                         If iMax = -1 Then
 
                             Dim sN As sNote = Me.NewNote
@@ -419,7 +411,7 @@ Public Class snDash
                             fN.SetDelegates(AddressOf Me.ProcCommand_Remote, AddressOf Me.CloseGUI_Remote, AddressOf Me.GetSortedKeys_Remote, AddressOf Me.GetKeyTitleRefs_Remote)
                             fN.iKey = 0
                             fN.LicenseLocked = (Me.iLicLevel <> 1)
-                            fN.Location = New Point(sN.Location.X, sN.Location.Y)
+                            fN.Location = sN.Location
                             Me.NoteGUIs.Add(0, fN)
                             If (Me.NoteGUIs(0).LicenseLocked) Then
                                 Me.Notes(0).Content = "Invalid License Key" + vbCrLf + vbCrLf + "Your copy of  Sticky Notes is not registered yet." + vbCrLf + "To register please use the 'Lock' button below." + vbCrLf + "To purchase a license key use 'Buy' button below to " + vbCrLf + "navigate to a secure server."
@@ -466,7 +458,7 @@ Public Class snDash
                         fN.SetDelegates(AddressOf Me.ProcCommand_Remote, AddressOf Me.CloseGUI_Remote, AddressOf Me.GetSortedKeys_Remote, AddressOf Me.GetKeyTitleRefs_Remote)
                         Me.NoteGUIs.Add(0, fN)
 
-                        Me.NoteGUIs(0).Location = New Point(Me.Notes(0).Location.X, Me.Notes(0).Location.Y)
+                        Me.NoteGUIs(0).Location = Me.Notes(0).Location
                         Me.NoteGUIs(0).Show()
                         Me.NoteGUIs(0).SyncGUI()
                         Me.NoteGUIs(0).SynchTextBox()
@@ -490,10 +482,10 @@ Public Class snDash
                     fN.Note = sN
                     fN.txNoteRT.Text = sN.Content
                     fN.iKey = iCkey
-                    fN.Location = New Point(Me.Notes(iCkey).Location.X, Me.Notes(iCkey).Location.Y)
+                    fN.Location = Me.Notes(iCkey).Location
                     fN.LicenseLocked = (Me.iLicLevel <> 1)
                     If Me.Notes(iCkey).AutoSize Then
-                        fN.Size = New System.Drawing.Size(Me.Notes(iCkey).Size.Width, Me.Notes(iCkey).Size.Height)
+                        fN.Size = Me.Notes(iCkey).Size
                     End If
                     fN.SetDelegates(AddressOf Me.ProcCommand_Remote, AddressOf Me.CloseGUI_Remote, AddressOf Me.GetSortedKeys_Remote, AddressOf Me.GetKeyTitleRefs_Remote)
                     Me.NoteGUIs.Add(iCkey, fN)
@@ -545,7 +537,7 @@ Public Class snDash
                         fN.txNoteRT.Text = Me.Notes(iKey).Content
                         fN.SetDelegates(AddressOf Me.ProcCommand_Remote, AddressOf Me.CloseGUI_Remote, AddressOf Me.GetSortedKeys_Remote, AddressOf Me.GetKeyTitleRefs_Remote)
                         fN.iKey = iKey
-                        fN.Location = New Point(Me.Notes(iKey).Location.X, Me.Notes(iKey).Location.Y)
+                        fN.Location = Me.Notes(iKey).Location
                         If (bForceUnRolled) Then fN.Note.RolledUp = False
                         Me.NoteGUIs.Add(iKey, fN)
                     End If

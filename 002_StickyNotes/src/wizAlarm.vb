@@ -19,7 +19,7 @@ Public Class wizAlarm
     End Sub
 
     Private Sub lbHead_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        pntMStart = lbHead.PointToScreen(New Point(e.X, e.Y))
+        pntMStart = lbHead.PointToScreen(e.Location)
         pntFStart = Me.Location
         bDrag = True
     End Sub
@@ -31,7 +31,7 @@ Public Class wizAlarm
                 ' own coordinates would shift under the pointer. For example, a drag started at
                 ' screen (100, 100) with the form at (400, 200), with the pointer now at (130,
                 ' 90), puts the form at (430, 190).
-                Dim ptM As Point = lbHead.PointToScreen(New Point(e.X, e.Y))
+                Dim ptM As Point = lbHead.PointToScreen(e.Location)
                 Dim intMX As Integer = ptM.X - pntMStart.X
                 Me.Left = pntFStart.X + intMX
                 Dim intMY As Integer = ptM.Y - pntMStart.Y
