@@ -5,9 +5,9 @@
 <Serializable()>
 Public Class clsAlarm
 
-    Private Const FREQ_HOURLY As Integer = 2001
-    Private Const FREQ_DAILY As Integer = 2002
-    Private Const FREQ_MONTHLY As Integer = 2003
+    Friend Const FREQ_HOURLY As Integer = 2001
+    Friend Const FREQ_DAILY As Integer = 2002
+    Friend Const FREQ_MONTHLY As Integer = 2003
 
     Public Property IsON As Boolean
     Public Property Repeat As Boolean

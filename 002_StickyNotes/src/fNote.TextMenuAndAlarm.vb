@@ -360,7 +360,7 @@ Partial Public Class fNote
 
 #Region "Paste Special Characters"
 
-    Private Sub mnuC_SCSpecialCars_Click(sender As Object, e As EventArgs) Handles mnuC_SC149.Click, mnuC_SC133.Click, mnuC_SC174.Click, mnuC_SC169.Click, mnuC_SC153.Click, mnuC_SC128.Click, mnuC_SC162.Click, mnuC_SC163.Click, mnuC_SC167.Click, mnuC_SC182.Click, mnuC_SC188.Click, mnuC_SC189.Click, mnuC_SC190.Click, mnuC_SC247.Click, mnuC_SC181.Click, mnuC_SC248.Click
+    Private Sub mnuC_SCSpecialChars_Click(sender As Object, e As EventArgs) Handles mnuC_SC149.Click, mnuC_SC133.Click, mnuC_SC174.Click, mnuC_SC169.Click, mnuC_SC153.Click, mnuC_SC128.Click, mnuC_SC162.Click, mnuC_SC163.Click, mnuC_SC167.Click, mnuC_SC182.Click, mnuC_SC188.Click, mnuC_SC189.Click, mnuC_SC190.Click, mnuC_SC247.Click, mnuC_SC181.Click, mnuC_SC248.Click
         Try
             Dim selStart As Integer = txNoteRT.SelectionStart
             Dim selLength As Integer = txNoteRT.SelectionLength

@@ -36,14 +36,14 @@ Partial Public Class fNote
     ''' <summary>
     ''' Starts a title-bar drag: the pointer's start in screen coordinates and the form's location.
     ''' </summary>
-    Private Sub lbDragBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbHead.MouseDown
+    Private Sub lbHead_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbHead.MouseDown
         If e.Button <> MouseButtons.Left Then Return
         pntMStart = lbHead.PointToScreen(e.Location)
         pntFStart = Me.Location
         bDrag = True
     End Sub
 
-    Private Sub lbDragBar_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbHead.MouseMove
+    Private Sub lbHead_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbHead.MouseMove
         Try
             If bDrag Then 'Basically if user has clicked mouse down on the control... don't over think it.
                 Dim sBound As Rectangle, rBound As Rectangle, lBound As Rectangle, bBound As Rectangle, tBound As Rectangle
@@ -96,7 +96,7 @@ Partial Public Class fNote
         End Try
     End Sub
 
-    Private Sub lbDragBar_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbHead.MouseUp
+    Private Sub lbHead_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbHead.MouseUp
         Try
             If bDrag = True Then
                 Dim sBound As Rectangle, rBound As Rectangle, lBound As Rectangle, bBound As Rectangle, tBound As Rectangle

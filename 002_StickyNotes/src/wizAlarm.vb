@@ -53,7 +53,7 @@ Public Class wizAlarm
     ''' Bound to MouseDown. It shows the pressed image for the current state, Click then toggles
     ''' IsON, and MouseLeave restores the normal image through SyncGUI.
     ''' </summary>
-    Private Sub picOnOff_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles picOnOff.MouseDown
+    Private Sub picOnOff_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles picOnOff.MouseDown
         Try
             Dim pic As PictureBox = DirectCast(sender, PictureBox)  'Bring Sender to Normal State
             If oAlarm.IsON Then
@@ -111,7 +111,7 @@ Public Class wizAlarm
             ' no day would match.
             If oAlarm.IsON = True AndAlso oAlarm.Repeat = True Then
                 Select Case oAlarm.RepeatFrequency
-                    Case 2002   'daily
+                    Case clsAlarm.FREQ_DAILY
                         If oAlarm.DailyDays.Count = 0 Then oAlarm.IsON = False
                 End Select
             End If
@@ -217,7 +217,7 @@ Public Class wizAlarm
                 If oAlarm.NextAlarm < Now Then oAlarm.NextAlarm = Now.AddMinutes(-1) : oAlarm.SetNextAlarm()    'set 1 minute into past to force sync
                 'if everything adds up - check if syncing required
                 Select Case oAlarm.RepeatFrequency
-                    Case 2002   'daily
+                    Case clsAlarm.FREQ_DAILY
                         If Not IsNothing(Me.picDaily.Image) Then
                             Me.picDaily.Image.Dispose()
                             Me.picDaily.Image = Nothing
@@ -322,7 +322,7 @@ Public Class wizAlarm
                         ' fires, only when the value really differs.
                         If Me.dtpDHour.Value.Subtract(oAlarm.DailyAlarmTime).TotalSeconds <> 0 Then Me.dtpDHour.Value = oAlarm.DailyAlarmTime
 
-                    Case 2001   'hourly
+                    Case clsAlarm.FREQ_HOURLY
                         Me.picDaily.Image = My.Resources.optButtonUnChecked
                         Me.picHourly.Image = My.Resources.optButtonChecked
                         Me.picMonthly.Image = My.Resources.optButtonUnChecked
@@ -346,7 +346,7 @@ Public Class wizAlarm
                         If oAlarm.HourlyStartTime.Hour <> Me.dtpHStartHour.Value.Hour OrElse oAlarm.HourlyStartTime.Minute <> Me.dtpHStartHour.Value.Minute OrElse oAlarm.HourlyStartTime.Second <> Me.dtpHStartHour.Value.Second Then Me.dtpHStartHour.Value = oAlarm.HourlyStartTime    'Sync Hourly Start Time
                         If oAlarm.HourlyEndTime.Hour <> Me.dtpHEndHour.Value.Hour OrElse oAlarm.HourlyEndTime.Minute <> Me.dtpHEndHour.Value.Minute OrElse oAlarm.HourlyEndTime.Second <> Me.dtpHEndHour.Value.Second Then Me.dtpHEndHour.Value = oAlarm.HourlyEndTime    'Sync Hourly End Time
 
-                    Case 2003   'monthly
+                    Case clsAlarm.FREQ_MONTHLY
                         Me.picDaily.Image = My.Resources.optButtonUnChecked
                         Me.picHourly.Image = My.Resources.optButtonUnChecked
                         Me.picMonthly.Image = My.Resources.optButtonChecked
@@ -495,7 +495,7 @@ Public Class wizAlarm
                 ' A minute in the past makes the SyncGUI call below treat NextAlarm as expired and
                 ' compute the first hourly occurrence from now.
                 oAlarm.NextAlarm = Now.AddMinutes(-1)
-                oAlarm.RepeatFrequency = 2001
+                oAlarm.RepeatFrequency = clsAlarm.FREQ_HOURLY
                 SyncGUI()
             End If
         Catch ex As Exception
@@ -508,7 +508,7 @@ Public Class wizAlarm
                 ' Same backdating as the hourly option, so the first daily occurrence is counted
                 ' from now.
                 oAlarm.NextAlarm = Now.AddMinutes(-1)
-                oAlarm.RepeatFrequency = 2002
+                oAlarm.RepeatFrequency = clsAlarm.FREQ_DAILY
                 SyncGUI()
             End If
         Catch ex As Exception
@@ -518,7 +518,7 @@ Public Class wizAlarm
     Private Sub picMonthly_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picMonthly.Click, lbMonthly.Click
         Try
             If oAlarm.IsON AndAlso oAlarm.Repeat Then
-                oAlarm.RepeatFrequency = 2003
+                oAlarm.RepeatFrequency = clsAlarm.FREQ_MONTHLY
                 SyncGUI()
             End If
         Catch ex As Exception
