@@ -1,6 +1,4 @@
 Imports System.Runtime.InteropServices
-Imports System
-Imports System.Windows.Forms
 Public Class TransparentRichTextBox
     Inherits RichTextBox
 

@@ -592,9 +592,6 @@ Partial Public Class fNote
 
                 If Note.Content <> txNoteRT.Text Then
 
-                    'is it the last character?
-                    Dim bLastCharRemoved As Boolean = txNoteRT.Text.Length < Note.Content.Length
-
                     ' The previous content is kept in sUndoText before Note.Content takes the new
                     ' text.
                     sUndoText = Note.Content
